@@ -122,7 +122,7 @@ Public Class Form1
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub Client_DownloadStringCompleted(ByVal sender As Object, ByVal e As System.Net.DownloadStringCompletedEventArgs)
-        ' On error or cancel, the file, grid and saved time are left untouched.
+        ' On error or cancel, the file, grid and saved time are left untouched, and an error is shown.
         If Not (e.Error IsNot Nothing OrElse e.Cancelled) Then
             Try
                 ' FillJadval reads the file from disk, so the write must come first.
@@ -131,11 +131,13 @@ Public Class Form1
                 My.Settings.lastupdated = FarsiDate()
                 My.Settings.Save()
                 lbllastupdate.Text = My.Settings.lastupdated
-                btnupdate.Image = My.Resources.refresh
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
+        ElseIf e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
         End If
+        btnupdate.Image = My.Resources.refresh
 
     End Sub
 End Class

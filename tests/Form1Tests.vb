@@ -92,11 +92,23 @@ Public Class Form1Tests
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
         Try
-            Using form As New Form1
+            ' Closes the error message, which would otherwise hold the test.
+            Dim shown As String = Nothing
+            Using form As New Form1, closer As New Timer With {.Interval = 100, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToArray()
+                                                shown = dialog.Text
+                                                dialog.Close()
+                                            Next
+                                        End Sub
                 form.Show()
                 Dim label As String = Tool(form, "lbllastupdate").Text
-                Tool(form, "btnupdate").PerformClick()
-                Pump(Function() False, 3)
+                Dim button As ToolStripItem = Tool(form, "btnupdate")
+                button.PerformClick()
+                Dim waiting As Object = button.Image
+                Pump(Function() shown IsNot Nothing, 20)
+                Assert.NotNull(shown)
+                Assert.NotSame(waiting, button.Image)
                 Assert.Equal(kept, File.ReadAllText(tblPath))
                 Assert.Equal("1 -  استقلال تهران", Grid(form).Rows(0).Cells(0).Value)
                 Assert.Equal(18, Grid(form).Rows.Count)
