@@ -125,6 +125,10 @@ Public Class Form1
         ' On error or cancel, the file, grid and saved time are left untouched, and an error is shown.
         If Not (e.Error IsNot Nothing OrElse e.Cancelled) Then
             Try
+                ' Content that is not XML throws here, before it can replace the file.
+                Dim check As New XmlDocument
+                check.XmlResolver = Nothing
+                check.LoadXml(e.Result)
                 ' FillJadval reads the file from disk, so the write must come first.
                 System.IO.File.WriteAllText(Application.StartupPath + "\League.tbl", e.Result)
                 FillJadval()
