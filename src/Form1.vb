@@ -47,7 +47,6 @@ Public Class Form1
     End Sub
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Function GetNameTeam(ByVal team As String) As String
-        Dim teamName As String = String.Empty
         Select Case team
             Case "sep"
                 Return "سپاهان اصفهان"
@@ -87,7 +86,7 @@ Public Class Form1
                 Return "داماش گیلان"
         End Select
         ' An unknown code gives an empty name, not an error.
-        Return teamName
+        Return String.Empty
     End Function
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub CustomizeDataGrid()
