@@ -5,11 +5,11 @@ Imports System.Globalization
 
 
 Public Class Form1
-    Dim p As New PersianCalendar
+    Dim calendar As New PersianCalendar
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Function FarsiDate() As String
         ' Date parts are zero-padded but time parts are not, so five past nine shows as "9:5:3".
-        Return Format(p.GetYear(Now), "0000") & "/" & Format(p.GetMonth(Now), "00") & "/" & Format(p.GetDayOfMonth(Now), "00") & " - " & Now.Hour & ":" & Now.Minute & ":" & Now.Second
+        Return Format(calendar.GetYear(Now), "0000") & "/" & Format(calendar.GetMonth(Now), "00") & "/" & Format(calendar.GetDayOfMonth(Now), "00") & " - " & Now.Hour & ":" & Now.Minute & ":" & Now.Second
     End Function
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub FillJadval()
@@ -27,19 +27,19 @@ Public Class Form1
             ' Always reads exactly 18 team nodes. Fewer nodes or a missing attribute throws,
             ' leaving the grid with only the rows added before the failure.
             For i As Integer = 0 To 17
-                Dim dgw As New DataGridViewRow
-                dgw.CreateCells(dgwJadval)
+                Dim row As New DataGridViewRow
+                row.CreateCells(dgwJadval)
                 ' The "0 " format gives "1 -  " plus the team name.
-                dgw.Cells(0).Value = (i + 1).ToString("0 ") & "-  " & GetNameTeam(tblnode.ChildNodes(i).Attributes("name").InnerText)
-                dgw.Cells(1).Value = tblnode.ChildNodes(i).Attributes("bazi").InnerText
-                dgw.Cells(2).Value = tblnode.ChildNodes(i).Attributes("bord").InnerText
-                dgw.Cells(3).Value = tblnode.ChildNodes(i).Attributes("mosavi").InnerText
-                dgw.Cells(4).Value = tblnode.ChildNodes(i).Attributes("bakht").InnerText
-                dgw.Cells(5).Value = tblnode.ChildNodes(i).Attributes("zadeh").InnerText
-                dgw.Cells(6).Value = tblnode.ChildNodes(i).Attributes("khordeh").InnerText
-                dgw.Cells(7).Value = tblnode.ChildNodes(i).Attributes("tafazol").InnerText
-                dgw.Cells(8).Value = tblnode.ChildNodes(i).Attributes("emtiaz").InnerText
-                dgwJadval.Rows.Add(dgw)
+                row.Cells(0).Value = (i + 1).ToString("0 ") & "-  " & GetNameTeam(tblnode.ChildNodes(i).Attributes("name").InnerText)
+                row.Cells(1).Value = tblnode.ChildNodes(i).Attributes("bazi").InnerText
+                row.Cells(2).Value = tblnode.ChildNodes(i).Attributes("bord").InnerText
+                row.Cells(3).Value = tblnode.ChildNodes(i).Attributes("mosavi").InnerText
+                row.Cells(4).Value = tblnode.ChildNodes(i).Attributes("bakht").InnerText
+                row.Cells(5).Value = tblnode.ChildNodes(i).Attributes("zadeh").InnerText
+                row.Cells(6).Value = tblnode.ChildNodes(i).Attributes("khordeh").InnerText
+                row.Cells(7).Value = tblnode.ChildNodes(i).Attributes("tafazol").InnerText
+                row.Cells(8).Value = tblnode.ChildNodes(i).Attributes("emtiaz").InnerText
+                dgwJadval.Rows.Add(row)
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
